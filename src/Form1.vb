@@ -69,7 +69,7 @@ Public Class Form1
 
 
         'lancio la visualizzazione delle date
-        lblStartNow.Text = "data e ora di avvio: " & FormatDateTime(datLavorata, vbGeneralDate) & " - data e ora attuale: " & FormatDateTime(tbNow, vbGeneralDate)
+        lblStartNow.Text = "data e ora di avvio: " & FormatDateTime(datLavorata, vbGeneralDate) & " - data e ora attuale: " & FormatDateTime(Now(), vbGeneralDate)
 
 
         'inverto l'ordine delle date nel caso l'orologio fosse indietro
@@ -137,11 +137,13 @@ Public Class Form1
         ' DateDiff by WeekOfYear counts week boundaries crossed, not whole spans of seven days. So
         ' it can be one more than the day total divided by 7, and the remainder below is then
         ' negative.
-        iTotWeekOfAll = DateDiff(DateInterval.WeekOfYear, datLavorata, tbNow)
+        ' Both counts compare dates alone, as in Calcola: the shift above already leaves out a day
+        ' that is not yet full.
+        iTotWeekOfAll = DateDiff(DateInterval.WeekOfYear, datLavorata.Date, tbNow.Date)
 
         'calcolo dei giorni totali
         Dim iTotDayOfAll As Integer
-        iTotDayOfAll = DateDiff(DateInterval.Day, datLavorata, tbNow)
+        iTotDayOfAll = DateDiff(DateInterval.Day, datLavorata.Date, tbNow.Date)
 
         'scrivo giorni parziali e totali visualizzabili.
         'iTemp = Giorni parziali
