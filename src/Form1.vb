@@ -185,12 +185,12 @@ Public Class Form1
         lblDiffEstesa.Text = "tempo calcolato in settimane e giorni: " & CStr(iTotWeekOfAll) & " Settimane e " & CStr(iTotDayOfPartial) & " Giorni," & vbCrLf & "in giorni totali: " & CStr(iTotDayOfAll) & " Giorni"
 
         'calcolo il tempo di attività del PC
-        'acquisisco il TickCount che viene
+        'acquisisco il conteggio dello Stopwatch che viene
         'azzerato all'avvio del sistema
-        Dim iMS As Integer
-        ' TickCount is a signed 32-bit count of milliseconds since system start, and Duration
-        ' drops any sign.
-        iMS = Environment.TickCount
+        Dim iMS As Long
+        ' Stopwatch counts from system start in 64 bits, so it does not wrap as the 32-bit
+        ' TickCount does after about 24.9 days.
+        iMS = Stopwatch.GetTimestamp * 1000 \ Stopwatch.Frequency
 
         Dim oRitorno As TimeSpan
         oRitorno = TimeSpan.FromMilliseconds(iMS)
@@ -199,8 +199,9 @@ Public Class Form1
         Dim StrTimeOperativo As String
         StrTimeOperativo = oRitorno.Duration.ToString
 
-        ' TimeSpan.ToString shows seven fraction digits. Cutting the last four keeps milliseconds,
-        ' so "01:02:03.4560000" becomes "01:02:03.456".
+        ' TimeSpan.ToString shows seven fraction digits, and none on a whole second, so these are
+        ' added then. Cutting the last four keeps milliseconds: "01:02:03.4560000" becomes "01:02:03.456".
+        If oRitorno.Milliseconds = 0 Then StrTimeOperativo &= ".0000000"
         lblTempoPC.Text = "PC avviato da: " & StrTimeOperativo.Substring(0, Len(StrTimeOperativo) - 4)
 
     End Sub
