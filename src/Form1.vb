@@ -87,15 +87,15 @@ Public Class Form1
 
         'calcolo giorni
 
-        lblGGTotApp.Text = Format(Math.Truncate(CDec(CLng(iTotSec) \ 86400)), ("0"))
+        lblGGTotApp.Text = Format(CLng(iTotSec) \ 86400, "0")
 
         'calcolo ore
 
-        lblOOApp.Text = (Format(Math.Truncate(CDec(CLng(iTotSec) \ 3600)), "0"))
+        lblOOApp.Text = Format(CLng(iTotSec) \ 3600, "0")
 
         'calcolo minuti
 
-        lblMIApp.Text = (Format(Math.Truncate(CDec(CLng(iTotSec) \ 60)), "0"))
+        lblMIApp.Text = Format(CLng(iTotSec) \ 60, "0")
 
 
         ' calcolo secondi e millisecondi
@@ -113,7 +113,7 @@ Public Class Form1
         Dim iPartialMonths As Integer
         ' DateDiff by Month counts only month changes and ignores the day. Jan 31 to Feb 1 gives 1
         ' here, and the next step brings it to 0 months and 1 day.
-        iPartialMonths = DateDiff(DateInterval.Month, CDate(datLavorata), tbNow)
+        iPartialMonths = DateDiff(DateInterval.Month, datLavorata, tbNow)
 
         'verifica se il primo calcolo è incompleto
         If tbNow.Day < datLavorata.Day Then
@@ -271,7 +271,7 @@ Public Class Form1
         'inizialmente il parziale mesi è maggiore di uno in quanto si è appena passati
         'alla data successiva
         Dim iMonths As Integer
-        iMonths = DateDiff(DateInterval.Month, CDate(datLavorata), datNow)
+        iMonths = DateDiff(DateInterval.Month, datLavorata, datNow)
 
         'verifica se il primo calcolo è incompleto
         If datNow.Day < datLavorata.Day Then
@@ -280,9 +280,6 @@ Public Class Form1
         Else
             iTempFullMonth = datNow.Day - datLavorata.Day
         End If
-
-        'calcolo mesi
-        Dim iMM1 As Integer = iMonths
 
         'calcolo in settimane approssimato per eccesso giorni
         Dim iWWW As Integer
@@ -352,11 +349,11 @@ Public Class Form1
 
         End If
 
-        If iMM1 = 1 Then
+        If iMonths = 1 Then
             StrEtichettaAnni = " Mese"
         End If
 
-        lblDiffEstesa2.Text = "tempo calcolato in settimane: " & CStr(iWWW) & StrEtichettaSettimane & " e " & CStr(iDD2) & StrEtichettaMES & vbCrLf & "in mesi: " & CStr(iMM1) & StrEtichettaAnni & " e " & CStr(iTempFullDays) & StrEtichettaGGP & vbCrLf & "in giorni totali: " & CStr(iDD1) & StrEtichettaGGFull
+        lblDiffEstesa2.Text = "tempo calcolato in settimane: " & CStr(iWWW) & StrEtichettaSettimane & " e " & CStr(iDD2) & StrEtichettaMES & vbCrLf & "in mesi: " & CStr(iMonths) & StrEtichettaAnni & " e " & CStr(iTempFullDays) & StrEtichettaGGP & vbCrLf & "in giorni totali: " & CStr(iDD1) & StrEtichettaGGFull
 
     End Sub
 
