@@ -14,7 +14,7 @@ Public Class Form1
 
     Dim datOffset As Date
 
-    Private Sub Form1_activate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'avvio del timer che aggiornerà il display
         Timer1.Enabled = True
 
@@ -40,19 +40,16 @@ Public Class Form1
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
-        Dim tbNow As Date
+        Dim datNow As Date
         Dim datSwap As Date
 
-        Dim iTemp As Integer
-        Dim iTotSec As Double
-        Dim dblNow As Double
-        Dim dblSec As Double
+        Dim iPartialDays As Integer
+        Dim dblTotSec As Double
+        Dim dblElapsedDays As Double
         Dim datLavorata As Date
 
-        dblNow = Now().ToOADate
-
         ' OADate values are in days, so this is elapsed time in days.
-        dblSec = (dblNow - dblStart)
+        dblElapsedDays = Now().ToOADate - dblStart
 
         'acquisisce la data di avvio
         datLavorata = Date.FromOADate(dblStart)
@@ -62,9 +59,9 @@ Public Class Form1
             ' TimeOfDay compares time only. Before the start's time of day, the end is moved back
             ' one day, so a day counts only after a full 24 hours. Example: started at 22:00, at
             ' 01:00 the next day this gives 0 days.
-            tbNow = Date.FromOADate(Now.ToOADate - 1)
+            datNow = Date.FromOADate(Now.ToOADate - 1)
         Else
-            tbNow = Now()
+            datNow = Now()
         End If
 
 
@@ -73,38 +70,38 @@ Public Class Form1
 
 
         'inverto l'ordine delle date nel caso l'orologio fosse indietro
-        If datLavorata > tbNow Then
+        If datLavorata > datNow Then
             ' The shifted end can fall before the start, as in the 22:00 case, so the order is
             ' restored to keep every count non-negative.
             datSwap = datLavorata
-            datLavorata = tbNow
-            tbNow = datSwap
+            datLavorata = datNow
+            datNow = datSwap
         End If
 
         'calcolo in secondi millisecondi ecc della permanenza dell'applicazione nel tempo
 
-        iTotSec = (((Now.ToOADate) - dblStart) * 86400)
+        dblTotSec = (((Now.ToOADate) - dblStart) * 86400)
 
         'calcolo giorni
 
-        lblGGTotApp.Text = Format(CLng(iTotSec) \ 86400, "0")
+        lblGGTotApp.Text = Format(CLng(dblTotSec) \ 86400, "0")
 
         'calcolo ore
 
-        lblOOApp.Text = Format(CLng(iTotSec) \ 3600, "0")
+        lblOOApp.Text = Format(CLng(dblTotSec) \ 3600, "0")
 
         'calcolo minuti
 
-        lblMIApp.Text = Format(CLng(iTotSec) \ 60, "0")
+        lblMIApp.Text = Format(CLng(dblTotSec) \ 60, "0")
 
 
         ' calcolo secondi e millisecondi
 
-        lblSSApp.Text = Format(iTotSec, ("0.000"))
+        lblSSApp.Text = Format(dblTotSec, ("0.000"))
 
         ' calcolo tempo totale trascorso espresso in ore minuti secondi
 
-        lblTOTApp.Text = FormatDateTime(Date.FromOADate(dblSec), vbLongTime)
+        lblTOTApp.Text = FormatDateTime(Date.FromOADate(dblElapsedDays), vbLongTime)
 
         'calcolo differenza data in mesi
 
@@ -113,23 +110,23 @@ Public Class Form1
         Dim iPartialMonths As Integer
         ' DateDiff by Month counts only month changes and ignores the day. Jan 31 to Feb 1 gives 1
         ' here, and the next step brings it to 0 months and 1 day.
-        iPartialMonths = DateDiff(DateInterval.Month, datLavorata, tbNow)
+        iPartialMonths = DateDiff(DateInterval.Month, datLavorata, datNow)
 
         'verifica se il primo calcolo è incompleto
-        If tbNow.Day < datLavorata.Day Then
+        If datNow.Day < datLavorata.Day Then
             iPartialMonths -= 1
             ' Borrowed days are what is left of the start month plus the end day. Jan 20 to Mar 5
             ' gives 1 month and 31 - 20 + 5 = 16 days.
-            iTemp = Date.DaysInMonth(datLavorata.Year, datLavorata.Month) - datLavorata.Day + tbNow.Day
+            iPartialDays = Date.DaysInMonth(datLavorata.Year, datLavorata.Month) - datLavorata.Day + datNow.Day
         Else
-            iTemp = tbNow.Day - datLavorata.Day
+            iPartialDays = datNow.Day - datLavorata.Day
         End If
 
 
         'ora faccio il calcolo approssimato espresso in settimane
-        Dim iPartialWeeksOfParialMonths As Integer
+        Dim iPartialWeeksOfPartialMonths As Integer
 
-        iPartialWeeksOfParialMonths = iTemp \ 7
+        iPartialWeeksOfPartialMonths = iPartialDays \ 7
 
         'calcolo tempo totale segmentando le variabili a disposizione
         'calcolo delle settimane totali
@@ -139,20 +136,20 @@ Public Class Form1
         ' negative.
         ' Both counts compare dates alone, as in Calcola: the shift above already leaves out a day
         ' that is not yet full.
-        iTotWeekOfAll = DateDiff(DateInterval.WeekOfYear, datLavorata.Date, tbNow.Date)
+        iTotWeekOfAll = DateDiff(DateInterval.WeekOfYear, datLavorata.Date, datNow.Date)
 
         'calcolo dei giorni totali
         Dim iTotDayOfAll As Integer
-        iTotDayOfAll = DateDiff(DateInterval.Day, datLavorata.Date, tbNow.Date)
+        iTotDayOfAll = DateDiff(DateInterval.Day, datLavorata.Date, datNow.Date)
 
         'scrivo giorni parziali e totali visualizzabili.
-        'iTemp = Giorni parziali
+        'iPartialDays = Giorni parziali
 
-        iTemp -= iPartialWeeksOfParialMonths * 7
+        iPartialDays -= iPartialWeeksOfPartialMonths * 7
 
-        Dim iTempFull As Integer
+        Dim iTempFullDays As Integer
         ' This equals the leftover days after the whole months.
-        iTempFull = iPartialWeeksOfParialMonths * 7 + iTemp
+        iTempFullDays = iPartialWeeksOfPartialMonths * 7 + iPartialDays
 
 
         'calcolo giorni visualizzati real
@@ -179,7 +176,7 @@ Public Class Form1
         iAllMMM = iPartialMonths - iAllYYY * 12
 
         'visualizzo
-        lblGGApp.Text = Format(iTempFull, "00")
+        lblGGApp.Text = Format(iTempFullDays, "00")
         lblMMApp.Text = Format(iAllMMM, "00")
         lblAAApp.Text = (CStr(iAllYYY))
         lblDiffEstesa.Text = "tempo calcolato in settimane e giorni: " & CStr(iTotWeekOfAll) & " Settimane e " & CStr(iTotDayOfPartial) & " Giorni," & vbCrLf & "in giorni totali: " & CStr(iTotDayOfAll) & " Giorni"
@@ -192,16 +189,16 @@ Public Class Form1
         ' TickCount does after about 24.9 days.
         iMS = Stopwatch.GetTimestamp * 1000 \ Stopwatch.Frequency
 
-        Dim oRitorno As TimeSpan
-        oRitorno = TimeSpan.FromMilliseconds(iMS)
+        Dim oTempoPC As TimeSpan
+        oTempoPC = TimeSpan.FromMilliseconds(iMS)
 
         'lo USO PER IL COMPUTER STARTED
         Dim StrTimeOperativo As String
-        StrTimeOperativo = oRitorno.Duration.ToString
+        StrTimeOperativo = oTempoPC.Duration.ToString
 
         ' TimeSpan.ToString shows seven fraction digits, and none on a whole second, so these are
         ' added then. Cutting the last four keeps milliseconds: "01:02:03.4560000" becomes "01:02:03.456".
-        If oRitorno.Milliseconds = 0 Then StrTimeOperativo &= ".0000000"
+        If oTempoPC.Milliseconds = 0 Then StrTimeOperativo &= ".0000000"
         lblTempoPC.Text = "PC avviato da: " & StrTimeOperativo.Substring(0, Len(StrTimeOperativo) - 4)
 
     End Sub
