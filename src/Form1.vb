@@ -189,16 +189,16 @@ Public Class Form1
         ' TickCount does after about 24.9 days.
         iMS = Stopwatch.GetTimestamp * 1000 \ Stopwatch.Frequency
 
-        Dim oTempoPC As TimeSpan
-        oTempoPC = TimeSpan.FromMilliseconds(iMS)
+        Dim oRitorno As TimeSpan
+        oRitorno = TimeSpan.FromMilliseconds(iMS)
 
         'lo USO PER IL COMPUTER STARTED
         Dim StrTimeOperativo As String
-        StrTimeOperativo = oTempoPC.Duration.ToString
+        StrTimeOperativo = oRitorno.Duration.ToString
 
         ' TimeSpan.ToString shows seven fraction digits, and none on a whole second, so these are
         ' added then. Cutting the last four keeps milliseconds: "01:02:03.4560000" becomes "01:02:03.456".
-        If oTempoPC.Milliseconds = 0 Then StrTimeOperativo &= ".0000000"
+        If oRitorno.Milliseconds = 0 Then StrTimeOperativo &= ".0000000"
         lblTempoPC.Text = "PC avviato da: " & StrTimeOperativo.Substring(0, Len(StrTimeOperativo) - 4)
 
     End Sub
@@ -230,14 +230,14 @@ Public Class Form1
         Dim iTempFullDays As Integer
 
 
-        Dim iTempFullMonth As Integer
+        Dim iPartialDays As Integer
 
         Dim StrEtichettaGG As String
         Dim StrEtichettaGGFull As String
 
         Dim StrEtichettaGGP As String
-        Dim StrEtichettaMES As String
-        Dim StrEtichettaAnni As String
+        Dim StrEtichettaGGSettimane As String
+        Dim StrEtichettaMesi As String
         Dim StrEtichettaSettimane As String
 
         'stinge le date da confrontare
@@ -250,8 +250,8 @@ Public Class Form1
         StrEtichettaGGFull = " Giorni"
 
         StrEtichettaGGP = " Giorni"
-        StrEtichettaMES = " Giorni"
-        StrEtichettaAnni = " Mesi"
+        StrEtichettaGGSettimane = " Giorni"
+        StrEtichettaMesi = " Mesi"
         StrEtichettaSettimane = " Settimane"
 
         'acquisisce valori positivo o spegativo di differenza a seconda della richiesta
@@ -273,9 +273,9 @@ Public Class Form1
         'verifica se il primo calcolo è incompleto
         If datNow.Day < datLavorata.Day Then
             iMonths -= 1
-            iTempFullMonth = Date.DaysInMonth(datLavorata.Year, datLavorata.Month) - datLavorata.Day + datNow.Day
+            iPartialDays = Date.DaysInMonth(datLavorata.Year, datLavorata.Month) - datLavorata.Day + datNow.Day
         Else
-            iTempFullMonth = datNow.Day - datLavorata.Day
+            iPartialDays = datNow.Day - datLavorata.Day
         End If
 
         'calcolo in settimane approssimato per eccesso giorni
@@ -284,17 +284,17 @@ Public Class Form1
 
         'ora faccio il calcolo approssimato espresso in settimane
         Dim iWW As Integer
-        iWW = iTempFullMonth \ 7
+        iWW = iPartialDays \ 7
 
         'calcolo giorni totali con differenza delocalizzata dlle settimane del mese effettivo
         Dim iDD1 As Integer
         iDD1 = DateDiff(DateInterval.Day, datLavorata, datNow)
 
         'calcolo rapporto date per giorni parziali
-        iTempFullMonth = iTempFullMonth - iWW * 7
+        iPartialDays = iPartialDays - iWW * 7
 
         'calcolo giorni espressi in parziale
-        iTempFullDays = iWW * 7 + iTempFullMonth
+        iTempFullDays = iWW * 7 + iPartialDays
 
 
         'calcolo giorni visualizzati real
@@ -324,7 +324,7 @@ Public Class Form1
         If yY > 0 And Mm = 0 And iTempFullDays = 0 Then lblAnniversario.Visible = True Else lblAnniversario.Visible = False
 
         'gestione delle etichette plurali o meno per maggior senso comunicativo
-        If iTempFullMonth = 1 Then
+        If iPartialDays = 1 Then
             StrEtichettaGG = " Giorno"
         End If
 
@@ -338,7 +338,7 @@ Public Class Form1
         End If
 
         If iDD2 = 1 Then
-            StrEtichettaMES = " Giorno"
+            StrEtichettaGGSettimane = " Giorno"
         End If
 
         If iWWW = 1 Then
@@ -347,10 +347,10 @@ Public Class Form1
         End If
 
         If iMonths = 1 Then
-            StrEtichettaAnni = " Mese"
+            StrEtichettaMesi = " Mese"
         End If
 
-        lblDiffEstesa2.Text = "tempo calcolato in settimane: " & CStr(iWWW) & StrEtichettaSettimane & " e " & CStr(iDD2) & StrEtichettaMES & vbCrLf & "in mesi: " & CStr(iMonths) & StrEtichettaAnni & " e " & CStr(iTempFullDays) & StrEtichettaGGP & vbCrLf & "in giorni totali: " & CStr(iDD1) & StrEtichettaGGFull
+        lblDiffEstesa2.Text = "tempo calcolato in settimane: " & CStr(iWWW) & StrEtichettaSettimane & " e " & CStr(iDD2) & StrEtichettaGGSettimane & vbCrLf & "in mesi: " & CStr(iMonths) & StrEtichettaMesi & " e " & CStr(iTempFullDays) & StrEtichettaGGP & vbCrLf & "in giorni totali: " & CStr(iDD1) & StrEtichettaGGFull
 
     End Sub
 
